@@ -17,7 +17,7 @@ Public Class CheckForUpdateDialog
     Private Shared updateMessage As String = ""
     Private Shared errorMessage As String = ""
 
-    Shared configUrl As String = "https://www.belvato.com/update/?app=idupescleaner"
+    Shared configUrl As String = My.Settings.updateConfigUrl
     Public Shared isAutoCheck As Boolean = False
     Private Shared modalParent As Form = Nothing
 
@@ -37,7 +37,6 @@ Public Class CheckForUpdateDialog
                 Dim updateRequest As WebRequest = WebRequest.Create(configUrl)
                 Dim updateResponse As WebResponse = updateRequest.GetResponse()
                 Dim updateStream As New IO.StreamReader(updateResponse.GetResponseStream)
-                Dim xmlObj As XmlTextReader
                 Dim updateVersion As String = Nothing
                 Dim fileSize As String = Nothing
                 Using xmlObj = New XmlTextReader(updateStream)
@@ -188,7 +187,7 @@ Public Class CheckForUpdateDialog
     ''' Any exception from the probe, including an HTTP error status, counts as no connection.
     ''' </summary>
     Private Function IsConnectionAvailable() As Boolean
-        Dim uriString As String = "http://www.belvato.com"
+        Dim uriString As String = My.Settings.connectionCheckUrl
 
         Dim reqFP As WebRequest = WebRequest.Create(New Uri(uriString))
 

@@ -307,7 +307,7 @@ Partial Class Preferences
         Me.FolderBrowseTextBox1.Margin = New System.Windows.Forms.Padding(6, 8, 6, 8)
         Me.FolderBrowseTextBox1.Name = "FolderBrowseTextBox1"
         Me.FolderBrowseTextBox1.SelectedPath = ""
-        Me.FolderBrowseTextBox1.Size = New System.Drawing.Size(562, 32)
+        Me.FolderBrowseTextBox1.Size = New System.Drawing.Size(440, 32)
         Me.FolderBrowseTextBox1.TabIndex = 1
         '
         'Preferences
