@@ -39,13 +39,13 @@ Public Class ListViewComparator
         'get the comparison starting from listviews' x and y Items or from y and x.
         If sort = 0 Then
             'sort ascending
-            If col = 3 Or col = 4 Or col = 6 Then
+            If col = 3 Or col = 4 Or col = 8 Then
                 ' The remapping of 5 and 6 above is stored back into the field, so later calls
                 ' already see 9 or 8. Because 9 and 8 are never remapped again, repeating it is
                 ' harmless.
                 Return Integer.Parse(CType(x, ListViewItem).SubItems(col).Text).CompareTo( _
                     Integer.Parse(CType(y, ListViewItem).SubItems(col).Text))
-            ElseIf col = 5 Then
+            ElseIf col = 9 Then
                 Return TimeSpan.Parse(CType(x, ListViewItem).SubItems(col).Text).CompareTo( _
                     TimeSpan.Parse(CType(y, ListViewItem).SubItems(col).Text))
             Else
@@ -56,10 +56,10 @@ Public Class ListViewComparator
             End If
         Else
             'sort descending
-            If col = 3 Or col = 4 Or col = 6 Then
+            If col = 3 Or col = 4 Or col = 8 Then
                 Return Integer.Parse(CType(y, ListViewItem).SubItems(col).Text).CompareTo( _
                     Integer.Parse(CType(x, ListViewItem).SubItems(col).Text))
-            ElseIf col = 5 Then
+            ElseIf col = 9 Then
                 Return TimeSpan.Parse(CType(y, ListViewItem).SubItems(col).Text).CompareTo( _
                     TimeSpan.Parse(CType(x, ListViewItem).SubItems(col).Text))
             Else
