@@ -141,6 +141,35 @@ Public Class MainForm
         lvTracks.Sort()
     End Sub
 
+    ''' <summary>
+    ''' Deletes each selected track from the player's library, and its file when set in Preferences.
+    ''' </summary>
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
+        If MessageBox.Show(String.Format("Remove the {0} selected tracks from the library?", lvTracks.SelectedItems.Count), _
+                           Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
+            Exit Sub
+        End If
+        Dim player As Object = CreateObject("iTunes.Application")
+        For Each item As ListViewItem In New ArrayList(lvTracks.SelectedItems)
+            Dim track As Dictionary(Of String, Object) = CType(item.Tag, Dictionary(Of String, Object))
+            ' The 16 hex digits of the persistent ID are its high and low 32-bit halves.
+            Dim persistentID As String = CStr(track("Persistent ID"))
+            player.LibraryPlaylist.Tracks.ItemByPersistentID(Convert.ToInt32(persistentID.Substring(0, 8), 16), _
+                                                             Convert.ToInt32(persistentID.Substring(8, 8), 16)).Delete()
+            If PrefSettings.pref.prefDeleteTrackFile Then
+                Dim path As String = New Uri(TrackValue(track, "Location")).LocalPath
+                If IO.File.Exists(path) Then
+                    If PrefSettings.pref.prefMoveToTrash Then
+                        FileIO.FileSystem.DeleteFile(path, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                    Else
+                        IO.File.Delete(path)
+                    End If
+                End If
+            End If
+            lvTracks.Items.Remove(item)
+        Next
+    End Sub
+
     Private Sub btnPreferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreferences.Click
         Dim dlg As New Preferences
         If dlg.ShowDialog(Me) = DialogResult.OK Then

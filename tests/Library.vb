@@ -33,6 +33,30 @@ Friend Module Library
     End Sub
 
     ''' <summary>
+    ''' Until a form other than the main window or the status dialog opens, then clicks its button
+    ''' with the given text; returns the timer that waits, to be disposed by the caller.
+    ''' </summary>
+    Public Function Answer(ByVal main As Form, ByVal buttonText As String) As Timer
+        Dim waiter As New Timer
+        AddHandler waiter.Tick, Sub()
+                                    For Each open As Form In Application.OpenForms
+                                        If open IsNot main AndAlso Not TypeOf open Is StatusDialog Then
+                                            For Each button As Control In open.Controls
+                                                If button.Text = buttonText Then
+                                                    waiter.Stop()
+                                                    CType(button, Button).PerformClick()
+                                                    Exit Sub
+                                                End If
+                                            Next
+                                        End If
+                                    Next
+                                End Sub
+        waiter.Interval = 200
+        waiter.Start()
+        Return waiter
+    End Function
+
+    ''' <summary>
     ''' The "Track ID" of each listed track, in list order.
     ''' </summary>
     Public Function ListedIds(ByVal main As MainForm) As String

@@ -55,20 +55,11 @@ Public Class ScanTests
     Public Sub MissingFileEndsInAMessageBoxAndKeepsTheList()
         PrefSettings.pref.Reset()
         PrefSettings.pref.prefiTunesXMLFile = "/nonexistent/Library.xml"
-        Dim shown As Form = Nothing
-        Using main As New MainForm, closer As New Timer
+        Using main As New MainForm, answer As Timer = Library.Answer(main, "OK")
             main.Show()
             main.lvTracks.Items.Add("kept")
-            AddHandler closer.Tick, Sub()
-                                        For Each open As Form In Application.OpenForms
-                                            If open IsNot main AndAlso Not TypeOf open Is StatusDialog Then shown = open
-                                        Next
-                                        If shown IsNot Nothing Then shown.Close()
-                                    End Sub
-            closer.Interval = 200
-            closer.Start()
             Library.Click(main.btnScan)
-            Assert.NotNull(shown)
+            Assert.False(answer.Enabled)
             Assert.Equal(1, main.lvTracks.Items.Count)
         End Using
         PrefSettings.pref.Reset()
