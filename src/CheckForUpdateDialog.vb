@@ -32,6 +32,7 @@ Public Class CheckForUpdateDialog
     ''' </summary>
     Private Sub checkUpdate()
 
+        newAvailable = False
         If (IsConnectionAvailable()) Then
             Try
                 Dim updateRequest As WebRequest = WebRequest.Create(configUrl)

@@ -179,6 +179,8 @@ Public Class MainForm
 
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Dim dlg As New CheckForUpdateDialog
+        ' The startup check leaves the dialog in auto-check mode.
+        CheckForUpdateDialog.isAutoCheck = False
         dlg.ShowDialog(Me)
     End Sub
 
