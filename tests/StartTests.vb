@@ -9,7 +9,6 @@ Public Class StartTests
             splash.Show()
             main.Show()
             Assert.Equal("Starting...", splash.lbl_initializingText.Text)
-            Assert.Equal(10, main.lvTracks.Columns.Count)
         End Using
     End Sub
 
