@@ -91,6 +91,7 @@ Public Class MainForm
 
         lvTracks.ListViewItemSorter = Nothing
         sortColumn = -1
+        lvTracks.BeginUpdate()
         lvTracks.Items.Clear()
         For Each group As List(Of Dictionary(Of String, Object)) In groups
             If group.Count > 1 Then
@@ -99,6 +100,7 @@ Public Class MainForm
                 Next
             End If
         Next
+        lvTracks.EndUpdate()
     End Sub
 
     ''' <summary>
