@@ -107,9 +107,9 @@ Public Class CheckForUpdateDialog
                 RaiseEvent UpdateSuccess()
 
             Catch ex As Exception
-                ' A failed fetch or parse is still reported as UpdateSuccess. UpdateFailed is
-                ' raised only when the connection probe fails.
-                RaiseEvent UpdateSuccess()
+                ' A failed fetch or parse is reported as a failure, with its reason.
+                errorMessage = "Failed to check updates. " & ex.Message
+                RaiseEvent UpdateFailed()
             End Try
         Else
             errorMessage = "Failed to check updates. Please make sure that you have no availabe internet connection."
@@ -126,12 +126,15 @@ Public Class CheckForUpdateDialog
     Private Delegate Sub delegateSub()
 
     ''' <summary>
-    ''' Invoke re-enters this method on the UI thread and blocks the worker until it returns.
+    ''' Invoke re-enters this method on the UI thread and blocks the worker until it returns. An
+    ''' auto-check's dialog has no window yet, so it re-enters through the form given to checkForUpdates.
     ''' </summary>
     Private Sub OnUpdateSuccess() Handles Me.UpdateSuccess
 
         If (Me.InvokeRequired) Then
             Me.Invoke(New delegateSub(AddressOf Me.OnUpdateSuccess))
+        ElseIf (isAutoCheck AndAlso modalParent.InvokeRequired) Then
+            modalParent.Invoke(New delegateSub(AddressOf Me.OnUpdateSuccess))
         Else
 
             If (newAvailable) Then
@@ -170,6 +173,8 @@ Public Class CheckForUpdateDialog
     Private Sub OnUpdateFailed() Handles Me.UpdateFailed
         If (Me.InvokeRequired) Then
             Me.Invoke(New delegateSub(AddressOf Me.OnUpdateFailed))
+        ElseIf (isAutoCheck AndAlso modalParent.InvokeRequired) Then
+            modalParent.Invoke(New delegateSub(AddressOf Me.OnUpdateFailed))
         Else
             btnDownload.Visible = False
             message.Visible = True

@@ -41,18 +41,20 @@ Public Class FolderBrowseTextBox
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If selectDir Then
-            Dim fo As New FolderBrowserDialog
-            ' The current text is used as the starting selection.
-            fo.SelectedPath = Me.TextBox1.Text
-            If fo.ShowDialog Then
-                Me.TextBox1.Text = fo.SelectedPath
-            End If
+            Using fo As New FolderBrowserDialog
+                ' The current text is used as the starting selection.
+                fo.SelectedPath = Me.TextBox1.Text
+                If fo.ShowDialog Then
+                    Me.TextBox1.Text = fo.SelectedPath
+                End If
+            End Using
         Else
-            Dim dlg As New OpenFileDialog
-            dlg.FileName = Me.TextBox1.Text
-            If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Me.TextBox1.Text = dlg.FileName
-            End If
+            Using dlg As New OpenFileDialog
+                dlg.FileName = Me.TextBox1.Text
+                If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    Me.TextBox1.Text = dlg.FileName
+                End If
+            End Using
         End If
     End Sub
 

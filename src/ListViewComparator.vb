@@ -25,7 +25,7 @@ Public Class ListViewComparator
     End Sub
 
     ''' <summary>
-    ''' Descending order swaps the arguments rather than negating the result. Integer.Parse throws
+    ''' Descending order swaps the arguments rather than negating the result. Long.Parse throws
     ''' if a cell's text is not a whole number.
     ''' </summary>
     Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer _
@@ -43,8 +43,8 @@ Public Class ListViewComparator
                 ' The remapping of 5 and 6 above is stored back into the field, so later calls
                 ' already see 9 or 8. Because 9 and 8 are never remapped again, repeating it is
                 ' harmless.
-                Return Integer.Parse(CType(x, ListViewItem).SubItems(col).Text).CompareTo( _
-                    Integer.Parse(CType(y, ListViewItem).SubItems(col).Text))
+                Return Long.Parse(CType(x, ListViewItem).SubItems(col).Text).CompareTo( _
+                    Long.Parse(CType(y, ListViewItem).SubItems(col).Text))
             ElseIf col = 9 Then
                 Return TimeSpan.Parse(CType(x, ListViewItem).SubItems(col).Text).CompareTo( _
                     TimeSpan.Parse(CType(y, ListViewItem).SubItems(col).Text))
@@ -57,8 +57,8 @@ Public Class ListViewComparator
         Else
             'sort descending
             If col = 3 Or col = 4 Or col = 8 Then
-                Return Integer.Parse(CType(y, ListViewItem).SubItems(col).Text).CompareTo( _
-                    Integer.Parse(CType(x, ListViewItem).SubItems(col).Text))
+                Return Long.Parse(CType(y, ListViewItem).SubItems(col).Text).CompareTo( _
+                    Long.Parse(CType(x, ListViewItem).SubItems(col).Text))
             ElseIf col = 9 Then
                 Return TimeSpan.Parse(CType(y, ListViewItem).SubItems(col).Text).CompareTo( _
                     TimeSpan.Parse(CType(x, ListViewItem).SubItems(col).Text))

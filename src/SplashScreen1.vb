@@ -6,7 +6,8 @@ Public NotInheritable Class SplashScreen1
     Private Delegate Sub updateIntializeTextEventHandler() ' Used in updateInitializeText() to raise an event.
     Private Shared str_initializeText As String         ' String representing text to be displayed on the splash screen.
     ''' <summary>
-    ''' Shared event, so every SplashScreen1 instance receives it through its Handles clause.
+    ''' Shared event, so every SplashScreen1 instance receives it through its Handles clause until
+    ''' it is disposed.
     ''' </summary>
     Private Shared Event updateIntializeText As updateIntializeTextEventHandler ' Event that is fired by updateIntializeText.
 
@@ -37,6 +38,10 @@ Public NotInheritable Class SplashScreen1
         lbl_initializingText.Text = SplashScreen1.str_initializeText
         ' Repaints the label now, even while the thread that owns the form is busy starting up.
         lbl_initializingText.Update()
+    End Sub
+
+    Private Sub SplashScreen1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        RemoveHandler updateIntializeText, AddressOf initializeTextHandler
     End Sub
 
     Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -13,8 +13,9 @@ Public NotInheritable Class SplashScreen2
     Protected Overrides Sub OnPaintBackground(ByVal pevent As System.Windows.Forms.PaintEventArgs)
         With pevent.Graphics
             ' The picture is reloaded on each background paint and stretched over the whole form.
-            Dim img As Image = Image.FromStream(APP.GetResource("splash.png"))
-            .DrawImage(img, New Rectangle(0, 0, Me.Width, Me.Height))
+            Using stream As IO.Stream = APP.GetResource("splash.png"), img As Image = Image.FromStream(stream)
+                .DrawImage(img, New Rectangle(0, 0, Me.Width, Me.Height))
+            End Using
         End With
     End Sub
 

@@ -20,8 +20,6 @@ Public Class TrackSizeComparator
         ' A record without "Size" compares equal to everything, so its final position is not
         ' defined.
         If Not dict1.ContainsKey(key) Or Not dict2.ContainsKey(key) Then Return 0
-        ' Sizes above Integer.MaxValue (2147483647 bytes) make Integer.Parse throw an
-        ' OverflowException.
-        Return Integer.Parse(CStr(dict1.Item(key))).CompareTo(Integer.Parse(CStr(dict2.Item(key))))
+        Return Long.Parse(CStr(dict1.Item(key))).CompareTo(Long.Parse(CStr(dict2.Item(key))))
     End Function
 End Class

@@ -5,7 +5,7 @@ Public Class ListViewComparatorTests
     ''' text order.
     ''' </summary>
     Private Shared ReadOnly first As New ListViewItem(New String() {"b", "", "", "900", "9", "1380:00", "96 kbps", "", "96", "23:00:00"})
-    Private Shared ReadOnly second As New ListViewItem(New String() {"a", "", "", "1000", "10", "1440:00", "128 kbps", "", "128", "1.00:00:00"})
+    Private Shared ReadOnly second As New ListViewItem(New String() {"a", "", "", "3000000000", "10", "1440:00", "128 kbps", "", "128", "1.00:00:00"})
 
     <Theory>
     <InlineData(3, -1)>

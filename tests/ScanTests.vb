@@ -1,7 +1,7 @@
 Public Class ScanTests
 
     Private Shared ReadOnly tracks As String()() = { _
-        New String() {"A", "X", "P", "300"}, New String() {"B", "Y", "P", "100"}, New String() {"A", "Y", "Q", "300"}, _
+        New String() {"A", "X", "P", "3000000000"}, New String() {"B", "Y", "P", "100"}, New String() {"A", "Y", "Q", "3000000000"}, _
         New String() {"A", "X", "Q", "200"}, New String() {"B", "Y", "Q", "100"}}
 
     Private Shared Function Scan(ByVal useName As Boolean, ByVal useArtist As Boolean, ByVal useAlbum As Boolean, ByVal useSize As Boolean, ByVal inMemory As Boolean) As String
