@@ -127,7 +127,8 @@ Public Class CheckForUpdateDialog
 
     ''' <summary>
     ''' Invoke re-enters this method on the UI thread and blocks the worker until it returns. An
-    ''' auto-check's dialog has no window yet, so it re-enters through the form given to checkForUpdates.
+    ''' auto-check's dialog has no window yet, so it re-enters through the form given to
+    ''' checkForUpdates.
     ''' </summary>
     Private Sub OnUpdateSuccess() Handles Me.UpdateSuccess
 

@@ -40,7 +40,7 @@ Public NotInheritable Class SplashScreen1
         lbl_initializingText.Update()
     End Sub
 
-    Private Sub SplashScreen1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub SplashScreen1_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
         RemoveHandler updateIntializeText, AddressOf initializeTextHandler
     End Sub
 
