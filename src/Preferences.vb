@@ -16,13 +16,11 @@ Public Class Preferences
             ' Both size flags stay False when Size is unticked, whatever radio button is selected.
             .prefUseSizeApprox = CheckBox4.Checked And RadioButton2.Checked
             .prefUseSizeExact = CheckBox4.Checked And RadioButton1.Checked
-            With PrefSettings.pref
-                ' At least one field must mark a duplicate, so with none chosen, name is used.
-                ' Approximate size is not counted here.
-                If Not .prefUseName And Not .prefUseArtist And Not .prefUseAlbum And Not .prefUseSizeExact Then
-                    .prefUseName = True
-                End If
-            End With
+            ' At least one field must mark a duplicate, so with none chosen, name is used.
+            ' Approximate size is not counted here.
+            If Not .prefUseName And Not .prefUseArtist And Not .prefUseAlbum And Not .prefUseSizeExact Then
+                .prefUseName = True
+            End If
             .prefiTunesXMLFile = FolderBrowseTextBox1.SelectedPath
         End With
     End Sub
