@@ -48,7 +48,7 @@ Public Class ImageButton
 
     Private Sub ImageButton_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
-        Dim e2 As Graphics = e.Graphics
+        Dim g As Graphics = e.Graphics
 
         Select Case theState
 
@@ -58,18 +58,18 @@ Public Class ImageButton
                     ' scaled. A larger image is clipped, and a smaller one leaves BackColor
                     ' showing.
                     Dim rec1 As New Rectangle(New Point(0, 0), imgNormal.Size)
-                    e2.DrawImage(imgNormal, rec1)
+                    g.DrawImage(imgNormal, rec1)
                 End If
 
             Case eMouseState.Over
                 If imgHOver IsNot Nothing Then
                     Dim rec2 As New Rectangle(New Point(0, 0), imgHOver.Size)
-                    e2.DrawImage(imgHOver, rec2)
+                    g.DrawImage(imgHOver, rec2)
 
                 Else
                     If imgNormal IsNot Nothing Then
                         Dim rec1 As New Rectangle(New Point(0, 0), imgNormal.Size)
-                        e2.DrawImage(imgNormal, rec1)
+                        g.DrawImage(imgNormal, rec1)
                     End If
 
                 End If
@@ -77,11 +77,11 @@ Public Class ImageButton
             Case eMouseState.Down
                 If imgPressed IsNot Nothing Then
                     Dim rec3 As New Rectangle(New Point(0, 0), imgPressed.Size)
-                    e2.DrawImage(imgPressed, rec3)
+                    g.DrawImage(imgPressed, rec3)
                 Else
                     If imgNormal IsNot Nothing Then
                         Dim rec1 As New Rectangle(New Point(0, 0), imgNormal.Size)
-                        e2.DrawImage(imgNormal, rec1)
+                        g.DrawImage(imgNormal, rec1)
                     End If
 
                 End If
