@@ -78,7 +78,7 @@ Public Class CheckForUpdateDialog
                     ' part makes Convert.ToInt32 throw, which lands in the Catch below.
                     Dim versionParts() As String = Split(updateVersion, ".")
                     Dim numberParts(3) As Integer
-                    For i As Integer = 0 To Math.Min(versionParts.Length, 4) - 1 Step 1
+                    For i As Integer = 0 To Math.Min(versionParts.Length, numberParts.Length) - 1
                         numberParts(i) = Convert.ToInt32(versionParts(i))
                     Next
 
